@@ -1,0 +1,8 @@
+Public NotInheritable Class dlgCheckEngine
+
+    'User Clicks the OK button
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.Close()
+    End Sub
+
+End Class
