@@ -59,7 +59,7 @@ Module mdlMain
             If System.IO.File.Exists(MainFolder + "\output.exe") Then
                 System.IO.File.Delete(MainFolder + "\output.exe")
             End If
-            Shell("Midp2exe.exe -jar " + Chr(34) + JARFile + Chr(34) + " -o " + Chr(34) + "output.exe" + Chr(34), vbHide, True)
+            Shell("Midp2Exe.exe -jar " + Chr(34) + JARFile + Chr(34) + " -o " + Chr(34) + "output.exe" + Chr(34), vbHide, True)
             If Not System.IO.File.Exists(MainFolder + "\output.exe") Then
                 MsgBox("Compile failed, no output file", MsgBoxStyle.Exclamation, "Failed")
                 Exit Sub
@@ -105,7 +105,7 @@ Module mdlMain
             If System.IO.File.Exists(MainFolder + "\output.exe") Then
                 System.IO.File.Delete(MainFolder + "\output.exe")
             End If
-            Shell("Midp2exe.exe -jar " + Chr(34) + JARFile + Chr(34) + " -o " + Chr(34) + "output.exe" + Chr(34), vbHide, True)
+            Shell("Midp2Exe.exe -jar " + Chr(34) + JARFile + Chr(34) + " -o " + Chr(34) + "output.exe" + Chr(34), vbHide, True)
             If Not File.Exists(MainFolder + "\output.exe") Then
                 MsgBox("Compile failed, no output file", MsgBoxStyle.Exclamation, "Failed")
                 Exit Sub
