@@ -10,10 +10,13 @@ Module Modal
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If Not f.Modal OrElse Not f.Visible OrElse Not handled.Add(f) Then Continue For
                                        titles.Add(f.Text)
-                                       If look IsNot Nothing Then look(f)
-                                       Dim buttons = AllControls(f).OfType(Of Button)()
-                                       Dim b = If(buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = prefer), buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK"))
-                                       If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                                       ' Answered after this Tick, so that the timer ticks in a modal window look opens
+                                       f.BeginInvoke(Sub()
+                                                         If look IsNot Nothing Then look(f)
+                                                         Dim buttons = AllControls(f).OfType(Of Button)()
+                                                         Dim b = If(buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = prefer), buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK"))
+                                                         If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                                                     End Sub)
                                    Next
                                End Sub
         timer.Start()

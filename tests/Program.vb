@@ -7,16 +7,21 @@ Module Program
     Public ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "stubs"))
     Public ReadOnly Engine As String() = {"Midp2Exe.exe", "MidpRuntimeDLL.dll"}
 
-    ' Puts the stand-in engine into the program folder, or takes it out.
-    Sub SetEngine(ByVal present As Boolean)
-        For Each name In Engine
+    ' Puts the stand-in engine (or other files of a stand-in) into the program folder, or takes
+    ' them out.
+    Sub SetEngine(ByVal present As Boolean, Optional ByVal stub As String = "Midp2Exe", Optional ByVal names As String() = Nothing)
+        For Each name In If(names, Engine)
             If present Then
-                File.Copy(Path.Combine(Stubs, "Midp2Exe", "bin", "Debug", "net48", name), Path.Combine(Folder, name), True)
+                File.Copy(Built(stub, name), Path.Combine(Folder, name), True)
             Else
                 File.Delete(Path.Combine(Folder, name))
             End If
         Next
     End Sub
+
+    Function Built(ByVal stub As String, ByVal name As String) As String
+        Return Path.Combine(Stubs, stub, "bin", "Debug", "net48", name)
+    End Function
 
     ' Makes a JAR in a new folder whose manifest holds the given lines (none: no manifest).
     Function MakeJar(ByVal ParamArray manifest As String()) As String
