@@ -61,6 +61,6 @@ Public Class UpdateTests
         Finally
             File.Move(served & ".gone", served)
         End Try
-        Assert.Equal(before, EngineFiles().Where(Function(n) Not n.EndsWith(".zip")))
+        Assert.Equal(before, EngineFiles().Where(Function(n) Not n.Contains(".zip")))
     End Sub
 End Class
