@@ -18,7 +18,7 @@ Module Midp2Exe
                 Return 1
             End If
             Dim name = args(Array.IndexOf(args, "-o") + 1)
-            ' Copied, so that the copy may be run as this file may
+            ' File.Copy keeps this file's permission to be executed, so the copy can be run too
             File.Copy(self, name, True)
             Using output As New FileStream(name, FileMode.Append)
                 output.Write(jar, 0, jar.Length)
