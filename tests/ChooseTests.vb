@@ -25,7 +25,9 @@ Public Class ChooseTests
         File.WriteAllBytes(Path.Combine(folder, "empty.jar"), {})
         File.WriteAllText(Path.Combine(folder, "notes.txt"), "notes")
         Dim jar = Path.Combine(folder, name)
-        ' Typed into the file name box of the dialog, then Open
+        ' Typed into the file name box of the dialog, then Open. The dialog starts in the JAR's
+        ' folder: Mono's ignores Open while it shows a last folder that no longer exists.
+        main.dlgJARFile.InitialDirectory = folder
         Dim titles = Modal.Answer(Sub() main.btnJARFile.PerformClick(), "Open",
                                   Sub(f) If f.Text = "Select JAR file to open" Then Modal.AllControls(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = jar)
         Assert.Equal(If(refused, "", jar), main.txtJARFile.Text)
