@@ -18,8 +18,8 @@ Public Class frmMain
 
         System.IO.Directory.SetCurrentDirectory(MainFolder)
         'Check engine
-        If CheckEngine(MainFolder) = False Then dlgCheckEngine.ShowDialog() : Exit Sub
-        ' Reached only when the engine check passes.
+        If CheckEngine(MainFolder) = False Then dlgCheckEngine.ShowDialog()
+        ' Read even without the engine, so that closing does not save the default over it.
         LoadConfig()
     End Sub
 #End Region
