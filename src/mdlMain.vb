@@ -188,8 +188,8 @@ Module mdlMain
         Try
             If File.Exists(MainFolder + "\Midp2Exe.zip") Then File.Delete(MainFolder + "\Midp2Exe.zip")
             If File.Exists(MainFolder + "\MidpRuntimeDLL.zip") Then File.Delete(MainFolder + "\MidpRuntimeDLL.zip")
-            My.Computer.Network.DownloadFile("http://files.midp-tools.example/Download/Midp2Exe/Midp2Exe.zip", MainFolder + "\Midp2Exe.zip")
-            My.Computer.Network.DownloadFile("http://files.midp-tools.example/Download/Midp2Exe/MidpRuntimeDLL.zip", MainFolder + "\MidpRuntimeDLL.zip")
+            My.Computer.Network.DownloadFile("https://files.midp-tools.example/Download/Midp2Exe/Midp2Exe.zip", MainFolder + "\Midp2Exe.zip")
+            My.Computer.Network.DownloadFile("https://files.midp-tools.example/Download/Midp2Exe/MidpRuntimeDLL.zip", MainFolder + "\MidpRuntimeDLL.zip")
             If Not File.Exists(MainFolder + "\Midp2Exe.zip") Then Throw New Exception
             If Not File.Exists(MainFolder + "\MidpRuntimeDLL.zip") Then Throw New Exception
             Shell("unzip.exe e " + Chr(34) + MainFolder + "\Midp2Exe.zip" + Chr(34) + " -o" + Chr(34) + MainFolder + Chr(34), vbHide, True)

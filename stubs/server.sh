@@ -2,8 +2,9 @@
 # Stand-in for the download server behind midp-tools.example and files.midp-tools.example:
 # packs the stand-in engine (built first) into Download/Midp2Exe/Midp2Exe.zip and
 # MidpRuntimeDLL.zip under stubs/bin/site, maps both names to 127.0.0.1, points the link
-# /tmp/midp-tools.example at that folder and serves the link on 127.0.0.1:80 unless something
-# already serves there, so the clone that ran this last is the one served.
+# /tmp/midp-tools.example at that folder and serves the link over HTTPS on 127.0.0.1:443 unless
+# something already serves there, so the clone that ran this last is the one served. Its
+# certificate, made once for the machine, is added to the machine's trusted ones (Mono's too).
 set -e
 cd "$(dirname "$0")"
 mkdir -p bin/site/Download/Midp2Exe
@@ -15,7 +16,19 @@ for name, file in [("Midp2Exe", "Midp2Exe.exe"), ("MidpRuntimeDLL", "MidpRuntime
 PY
 ln -sfn "$PWD/bin/site" /tmp/midp-tools.example
 grep -q "files.midp-tools.example" /etc/hosts || echo "127.0.0.1 midp-tools.example files.midp-tools.example" >> /etc/hosts
-if ! (exec 3<>/dev/tcp/127.0.0.1/80) 2>/dev/null; then
-  nohup python3 -m http.server 80 --bind 127.0.0.1 --directory /tmp/midp-tools.example >/dev/null 2>&1 &
-  until (exec 3<>/dev/tcp/127.0.0.1/80) 2>/dev/null; do sleep 0.2; done
+cert=/usr/local/share/ca-certificates/midp-tools.example.crt key=/etc/ssl/private/midp-tools.example.key
+if [ ! -f "$cert" ] || [ ! -f "$key" ]; then
+  openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=midp-tools.example" -keyout "$key" -out "$cert" \
+    -addext "subjectAltName=DNS:midp-tools.example,DNS:files.midp-tools.example" 2>/dev/null
+  update-ca-certificates >/dev/null 2>&1
+fi
+if ! (exec 3<>/dev/tcp/127.0.0.1/443) 2>/dev/null; then
+  nohup python3 -c '
+import functools, http.server, ssl, sys
+server = http.server.ThreadingHTTPServer(("127.0.0.1", 443), functools.partial(http.server.SimpleHTTPRequestHandler, directory="/tmp/midp-tools.example"))
+tls = ssl.SSLContext(ssl.PROTOCOL_TLS_SERVER)
+tls.load_cert_chain(sys.argv[1], sys.argv[2])
+server.socket = tls.wrap_socket(server.socket, server_side=True)
+server.serve_forever()' "$cert" "$key" >/dev/null 2>&1 &
+  until (exec 3<>/dev/tcp/127.0.0.1/443) 2>/dev/null; do sleep 0.2; done
 fi

@@ -1,7 +1,8 @@
 Imports System.IO
 Imports JAR2EXE_Converter
 
-' Settings > Update engine!, against the stand-in download server (stubs/server.sh).
+' Settings > Update engine!, against the stand-in download server (stubs/server.sh), which
+' serves only HTTPS: an update over plain HTTP fails here.
 Public Class UpdateTests
     Implements IDisposable
 
