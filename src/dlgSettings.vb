@@ -4,7 +4,7 @@ Public Class dlgSettings
 
     Public Sub DisplayOverwrite()
         ' Codes: 0 skip, 1 overwrite, 2 ask. Any other value leaves the buttons as they were.
-        Select Case JAR2EXE_Converter.mdlMain.overwrite
+        Select Case overwrite
             Case 0
                 radio0.Checked = True
                 radio1.Checked = False
@@ -38,19 +38,19 @@ Public Class dlgSettings
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If radio0.Checked Then
-            JAR2EXE_Converter.mdlMain.overwrite = 0
+            overwrite = 0
         ElseIf radio1.Checked Then
-            JAR2EXE_Converter.mdlMain.overwrite = 1
+            overwrite = 1
         ElseIf radio2.Checked Then
-            JAR2EXE_Converter.mdlMain.overwrite = 2
+            overwrite = 2
         Else
             ' With no option checked, fall back to 1 (overwrite), the same option the designer
             ' checks by default.
-            JAR2EXE_Converter.mdlMain.overwrite = 1
+            overwrite = 1
         End If
 
         ' Only OK saves the setting; Cancel closes without touching mdlMain.overwrite.
-        JAR2EXE_Converter.mdlMain.SaveConfig()
+        SaveConfig()
         DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
