@@ -60,7 +60,7 @@ Public Class frmMain
 #End Region
 
 #Region "Run Midp2Exe command lines"
-    Private Sub btnBuild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompile.Click
+    Private Sub btnCompile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompile.Click
         ' The paths are reread from the text boxes, which are cleared after a rejected choice, so
         ' an empty box fails the checks below.
         JARFile = txtJARFile.Text
