@@ -45,7 +45,6 @@ Public Class frmMain
         ' If the dialog is cancelled, SelectedPath keeps its last value, which is checked again
         ' below.
         output = dlgOutput.SelectedPath
-        'Remove the "\"
         If Not CheckFolder(output) Then txtOutput.Text = "" : Exit Sub
         ' Both paths now lack a trailing "\", so the program folder is caught in either form.
         If output.EndsWith("\") Then output = output.Remove(output.Length - 1, 1)
